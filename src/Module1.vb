@@ -131,7 +131,7 @@ L1:
             Dim bool As Boolean = False
             ' rNodeEdit is reset even when no node matches.
             rNodeEdit = 0
-            For Each node As TreeNode In GetAllNodes(fMain.cTree.Nodes)
+            For Each node As TreeNode In fMain.GetAllNodes(fMain.cTree.Nodes)
                 ' The full path must match exactly, and the first match ends the search.
                 If node.FullPath = se Then
                     fMain.cTree.SelectedNode = node
@@ -145,5 +145,20 @@ L1:
                 MessageBox.Show("指定された項目は見つかりませんでした", APPNAME, MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Reads a book's tree: the root element holds nested &lt;node text="title"&gt; elements.
+    ''' </summary>
+    Public Sub DeserializeTreeView(ByVal treeView As TreeView, ByVal fileName As String)
+        Dim doc As New System.Xml.XmlDocument
+        doc.Load(fileName)
+        AddXmlNodes(treeView.Nodes, doc.DocumentElement)
+    End Sub
+
+    Private Sub AddXmlNodes(ByVal nodes As TreeNodeCollection, ByVal parent As System.Xml.XmlNode)
+        For Each x As System.Xml.XmlElement In parent.SelectNodes("node")
+            AddXmlNodes(nodes.Add(x.GetAttribute("text")).Nodes, x)
+        Next
     End Sub
 End Module

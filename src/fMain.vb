@@ -9,9 +9,10 @@ Public Class fMain
 
     Private Sub fMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        ' The form stays disabled until fMain_Shown has loaded a book and enables it again at its
-        ' end, so nothing can be clicked against the placeholder tree.
-        Me.Enabled = False
+        ' The tree and reader stay disabled until fMain_Shown has loaded a book and enables them
+        ' again at its end, so nothing can be clicked against the placeholder tree. The form itself
+        ' is not disabled: Mono's Windows Forms ignores all input to a form enabled again later.
+        Spliter.Enabled = False
 
         Dim scr As Screen = Screen.FromControl(Me)
 
@@ -134,7 +135,7 @@ Public Class fMain
     ''' Pre-order flattening: each node comes before its children. An empty collection gives an
     ''' empty list.
     ''' </summary>
-    Private Function GetAllNodes(ByVal Nodes As TreeNodeCollection) As ArrayList
+    Friend Function GetAllNodes(ByVal Nodes As TreeNodeCollection) As ArrayList
 
         Dim thisNode As TreeNode
         Dim arr As New ArrayList
@@ -353,7 +354,7 @@ Finds:
 
         展開()
 
-        Me.Enabled = True
+        Spliter.Enabled = True
         cRich.Focus()
 
     End Sub

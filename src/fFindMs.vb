@@ -1,0 +1,3 @@
+Public Class fFindMs
+
+End Class
