@@ -48,7 +48,7 @@ Partial Class fFindMs
         Me.MinimizeBox = False
         Me.Name = "fFindMs"
         Me.ShowInTaskbar = False
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "検索"
         Me.ResumeLayout(False)
         Me.PerformLayout()

@@ -331,7 +331,6 @@ Finds:
 
         SetFont()
 
-        cRich.DetectUrls = Not rBook.URLRink
         cRich.Visible = True
 
         cTree.Nodes.Clear()
@@ -342,6 +341,7 @@ Finds:
         LoadPropaty(rRunDir & sk & "\" & sk & ".ini")
         ' Needs rBook filled by LoadPropaty on the line above.
         Me.Text = sk & "（" & rBook.cCopyRight & "）"
+        cRich.DetectUrls = Not rBook.URLRink
 
         cTree.ExpandAll()
         cTree.Focus()

@@ -63,4 +63,11 @@ Friend Module Viewer
         If failure IsNot Nothing Then ExceptionDispatchInfo.Capture(failure).Throw()
         Return log
     End Function
+
+    ''' <summary>
+    ''' Raises a control's event as the user's input does, through its protected On method.
+    ''' </summary>
+    Sub Raise(ByVal control As Control, ByVal method As String, ByVal e As EventArgs)
+        control.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {e})
+    End Sub
 End Module
