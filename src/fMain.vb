@@ -257,7 +257,7 @@ Public Class fMain
                     If ret = DialogResult.Yes Then
                         ' Only visible nodes are followed, so children of collapsed nodes are
                         ' skipped.
-                        If Not cTree.SelectedNode.NextVisibleNode Is Nothing Then
+                        If Not cTree.SelectedNode Is Nothing AndAlso Not cTree.SelectedNode.NextVisibleNode Is Nothing Then
                             cTree.SelectedNode = cTree.SelectedNode.NextVisibleNode
                             cTree.Focus()
                             Application.DoEvents()
@@ -483,7 +483,7 @@ Finds:
         Dim hl As Integer = Len(rBook.URLの宣言語)
         Dim el As Integer = Len(rBook.EMailの宣言語)
 
-        Dim str As String = Trim(cRich.Lines(p - 1))
+        Dim str As String = Trim(If(cRich.Lines.Length < p, "", cRich.Lines(p - 1)))
 
         ' Declarations of two characters or fewer are ignored. The page tag is tested first, then
         ' URL, then e-mail, so a declaration that prefixes a later one wins.

@@ -93,8 +93,12 @@ Public Class JobTests
                 f.cFindText.Text = ""
                 f.cFindBtn.PerformClick()
                 Assert.Equal("Guide+Empty", f.cTree.SelectedNode.FullPath)
-            End Sub, DialogResult.Yes)
-        Assert.Equal({"見つかりませんでした。次の項目を検索しますか？", "次の項目はありません。", "検索語句が指定されていません"}, log)
+                f.cTree.SelectedNode = Nothing
+                f.cFindText.Text = "zzz"
+                f.cFindBtn.PerformClick()
+            End Sub, DialogResult.Yes, DialogResult.OK, DialogResult.OK, DialogResult.Yes)
+        Assert.Equal({"見つかりませんでした。次の項目を検索しますか？", "次の項目はありません。", "検索語句が指定されていません",
+                      "見つかりませんでした。次の項目を検索しますか？", "次の項目はありません。"}, log)
     End Sub
 
     <Fact>
@@ -120,9 +124,12 @@ Public Class JobTests
                     f.cタグの機能を実行.PerformClick()
                 Next
                 Assert.Equal("Guide", f.cTree.SelectedNode.FullPath)
+                f.cTree.SelectedNode = f.cTree.Nodes(0).Nodes(2)
+                f.cタグの機能を実行.PerformClick()
             End Sub)
         Assert.Equal({"行頭に有効なタグが書かれていないようです。", "指定された項目はありません。",
-                      "正しい書式でURLが書かれていないようです。", "正しい書式でメールアドレスが書かれていないようです。"}, log)
+                      "正しい書式でURLが書かれていないようです。", "正しい書式でメールアドレスが書かれていないようです。",
+                      "行頭に有効なタグが書かれていないようです。"}, log)
     End Sub
 
     <Fact>
