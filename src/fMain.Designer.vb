@@ -31,21 +31,21 @@ Partial Class fMain
         Me.cTreeFind = New System.Windows.Forms.Panel
         Me.SizeBtn = New System.Windows.Forms.NumericUpDown
         Me.cNodeSeleText = New System.Windows.Forms.TextBox
-        Me.Button2 = New System.Windows.Forms.Button
-        Me.cNodeFind_ = New System.Windows.Forms.Button
+        Me.cBackBtn = New System.Windows.Forms.Button
+        Me.cNodeFind = New System.Windows.Forms.Button
         Me.cPanelRich = New System.Windows.Forms.Panel
         Me.cRich = New System.Windows.Forms.RichTextBox
         Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.コピー = New System.Windows.Forms.ToolStripMenuItem
         Me.cタグの機能を実行 = New System.Windows.Forms.ToolStripMenuItem
         Me.cRichFind = New System.Windows.Forms.Panel
-        Me.Button1 = New System.Windows.Forms.Button
+        Me.cHelpBtn = New System.Windows.Forms.Button
         Me.cFindText = New System.Windows.Forms.TextBox
         Me.cFindBtn = New System.Windows.Forms.Button
         Me.StatusStrip1 = New System.Windows.Forms.StatusStrip
         Me.ToolStripStatusLabel1 = New System.Windows.Forms.ToolStripStatusLabel
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
-        Me.cHint_ = New System.Windows.Forms.CheckBox
+        Me.cHint = New System.Windows.Forms.CheckBox
         CType(Me.Spliter, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.Spliter.Panel1.SuspendLayout()
         Me.Spliter.Panel2.SuspendLayout()
@@ -123,8 +123,8 @@ Partial Class fMain
         Me.cTreeFind.BackColor = System.Drawing.Color.LightGray
         Me.cTreeFind.Controls.Add(Me.SizeBtn)
         Me.cTreeFind.Controls.Add(Me.cNodeSeleText)
-        Me.cTreeFind.Controls.Add(Me.Button2)
-        Me.cTreeFind.Controls.Add(Me.cNodeFind_)
+        Me.cTreeFind.Controls.Add(Me.cBackBtn)
+        Me.cTreeFind.Controls.Add(Me.cNodeFind)
         Me.cTreeFind.Dock = System.Windows.Forms.DockStyle.Top
         Me.cTreeFind.Font = New System.Drawing.Font("メイリオ", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cTreeFind.Location = New System.Drawing.Point(0, 0)
@@ -159,38 +159,38 @@ Partial Class fMain
         Me.cNodeSeleText.Size = New System.Drawing.Size(176, 20)
         Me.cNodeSeleText.TabIndex = 1
         '
-        'Button2
+        'cBackBtn
         '
-        Me.Button2.BackColor = System.Drawing.Color.LightGray
-        Me.Button2.FlatAppearance.BorderSize = 0
-        Me.Button2.FlatAppearance.MouseDownBackColor = System.Drawing.Color.Crimson
-        Me.Button2.FlatAppearance.MouseOverBackColor = System.Drawing.Color.WhiteSmoke
-        Me.Button2.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Button2.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Button2.Image = Global.にゃんずプロセッサ.My.Resources.Resources.modosu
-        Me.Button2.Location = New System.Drawing.Point(2, 4)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(27, 22)
-        Me.Button2.TabIndex = 2
-        Me.ToolTip1.SetToolTip(Me.Button2, "直前に選択されていた項目に戻ります。")
-        Me.Button2.UseVisualStyleBackColor = False
+        Me.cBackBtn.BackColor = System.Drawing.Color.LightGray
+        Me.cBackBtn.FlatAppearance.BorderSize = 0
+        Me.cBackBtn.FlatAppearance.MouseDownBackColor = System.Drawing.Color.Crimson
+        Me.cBackBtn.FlatAppearance.MouseOverBackColor = System.Drawing.Color.WhiteSmoke
+        Me.cBackBtn.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.cBackBtn.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.cBackBtn.Image = Global.にゃんずプロセッサ.My.Resources.Resources.modosu
+        Me.cBackBtn.Location = New System.Drawing.Point(2, 4)
+        Me.cBackBtn.Name = "cBackBtn"
+        Me.cBackBtn.Size = New System.Drawing.Size(27, 22)
+        Me.cBackBtn.TabIndex = 2
+        Me.ToolTip1.SetToolTip(Me.cBackBtn, "直前に選択されていた項目に戻ります。")
+        Me.cBackBtn.UseVisualStyleBackColor = False
         '
-        'cNodeFind_
+        'cNodeFind
         '
-        Me.cNodeFind_.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.cNodeFind_.BackColor = System.Drawing.Color.LightGray
-        Me.cNodeFind_.FlatAppearance.BorderSize = 0
-        Me.cNodeFind_.FlatAppearance.MouseDownBackColor = System.Drawing.Color.Crimson
-        Me.cNodeFind_.FlatAppearance.MouseOverBackColor = System.Drawing.Color.WhiteSmoke
-        Me.cNodeFind_.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.cNodeFind_.Image = Global.にゃんずプロセッサ.My.Resources.Resources.検索0
-        Me.cNodeFind_.Location = New System.Drawing.Point(269, 5)
-        Me.cNodeFind_.Name = "cNodeFind_"
-        Me.cNodeFind_.Size = New System.Drawing.Size(28, 22)
-        Me.cNodeFind_.TabIndex = 0
-        Me.ToolTip1.SetToolTip(Me.cNodeFind_, "項目の検索を行います。左のテキストボックスに検索したい項目名の" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "一部または全部を入力してからこの" & _
+        Me.cNodeFind.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.cNodeFind.BackColor = System.Drawing.Color.LightGray
+        Me.cNodeFind.FlatAppearance.BorderSize = 0
+        Me.cNodeFind.FlatAppearance.MouseDownBackColor = System.Drawing.Color.Crimson
+        Me.cNodeFind.FlatAppearance.MouseOverBackColor = System.Drawing.Color.WhiteSmoke
+        Me.cNodeFind.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.cNodeFind.Image = Global.にゃんずプロセッサ.My.Resources.Resources.検索0
+        Me.cNodeFind.Location = New System.Drawing.Point(269, 5)
+        Me.cNodeFind.Name = "cNodeFind"
+        Me.cNodeFind.Size = New System.Drawing.Size(28, 22)
+        Me.cNodeFind.TabIndex = 0
+        Me.ToolTip1.SetToolTip(Me.cNodeFind, "項目の検索を行います。左のテキストボックスに検索したい項目名の" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "一部または全部を入力してからこの" & _
                 "ボタンをクリックします。")
-        Me.cNodeFind_.UseVisualStyleBackColor = False
+        Me.cNodeFind.UseVisualStyleBackColor = False
         '
         'cPanelRich
         '
@@ -244,7 +244,7 @@ Partial Class fMain
         'cRichFind
         '
         Me.cRichFind.BackColor = System.Drawing.Color.LightGray
-        Me.cRichFind.Controls.Add(Me.Button1)
+        Me.cRichFind.Controls.Add(Me.cHelpBtn)
         Me.cRichFind.Controls.Add(Me.cFindText)
         Me.cRichFind.Controls.Add(Me.cFindBtn)
         Me.cRichFind.Dock = System.Windows.Forms.DockStyle.Top
@@ -255,20 +255,20 @@ Partial Class fMain
         Me.cRichFind.Size = New System.Drawing.Size(455, 30)
         Me.cRichFind.TabIndex = 8
         '
-        'Button1
+        'cHelpBtn
         '
-        Me.Button1.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.Button1.BackColor = System.Drawing.Color.LightGray
-        Me.Button1.FlatAppearance.BorderSize = 0
-        Me.Button1.FlatAppearance.MouseDownBackColor = System.Drawing.Color.Crimson
-        Me.Button1.FlatAppearance.MouseOverBackColor = System.Drawing.Color.WhiteSmoke
-        Me.Button1.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Button1.Image = Global.にゃんずプロセッサ.My.Resources.Resources.Ques1
-        Me.Button1.Location = New System.Drawing.Point(415, 5)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(28, 22)
-        Me.Button1.TabIndex = 3
-        Me.Button1.UseVisualStyleBackColor = False
+        Me.cHelpBtn.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.cHelpBtn.BackColor = System.Drawing.Color.LightGray
+        Me.cHelpBtn.FlatAppearance.BorderSize = 0
+        Me.cHelpBtn.FlatAppearance.MouseDownBackColor = System.Drawing.Color.Crimson
+        Me.cHelpBtn.FlatAppearance.MouseOverBackColor = System.Drawing.Color.WhiteSmoke
+        Me.cHelpBtn.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.cHelpBtn.Image = Global.にゃんずプロセッサ.My.Resources.Resources.Ques1
+        Me.cHelpBtn.Location = New System.Drawing.Point(415, 5)
+        Me.cHelpBtn.Name = "cHelpBtn"
+        Me.cHelpBtn.Size = New System.Drawing.Size(28, 22)
+        Me.cHelpBtn.TabIndex = 3
+        Me.cHelpBtn.UseVisualStyleBackColor = False
         '
         'cFindText
         '
@@ -315,19 +315,19 @@ Partial Class fMain
         Me.ToolStripStatusLabel1.Size = New System.Drawing.Size(391, 21)
         Me.ToolStripStatusLabel1.Text = "NyanzuViewer v1.20  Copyright© 2015 Valrira All rights reserved."
         '
-        'cHint_
+        'cHint
         '
-        Me.cHint_.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.cHint_.AutoSize = True
-        Me.cHint_.BackColor = System.Drawing.Color.DimGray
-        Me.cHint_.Font = New System.Drawing.Font("Meiryo UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.cHint_.ForeColor = System.Drawing.Color.White
-        Me.cHint_.Location = New System.Drawing.Point(634, 540)
-        Me.cHint_.Name = "cHint_"
-        Me.cHint_.Size = New System.Drawing.Size(85, 19)
-        Me.cHint_.TabIndex = 5
-        Me.cHint_.Text = "ヒントの表示"
-        Me.cHint_.UseVisualStyleBackColor = False
+        Me.cHint.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.cHint.AutoSize = True
+        Me.cHint.BackColor = System.Drawing.Color.DimGray
+        Me.cHint.Font = New System.Drawing.Font("Meiryo UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.cHint.ForeColor = System.Drawing.Color.White
+        Me.cHint.Location = New System.Drawing.Point(634, 540)
+        Me.cHint.Name = "cHint"
+        Me.cHint.Size = New System.Drawing.Size(85, 19)
+        Me.cHint.TabIndex = 5
+        Me.cHint.Text = "ヒントの表示"
+        Me.cHint.UseVisualStyleBackColor = False
         '
         'fMain
         '
@@ -335,7 +335,7 @@ Partial Class fMain
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.SlateGray
         Me.ClientSize = New System.Drawing.Size(767, 561)
-        Me.Controls.Add(Me.cHint_)
+        Me.Controls.Add(Me.cHint)
         Me.Controls.Add(Me.Spliter)
         Me.Controls.Add(Me.StatusStrip1)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
@@ -366,20 +366,20 @@ Partial Class fMain
     Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents TreePanel As System.Windows.Forms.Panel
     Friend WithEvents cTreeFind As System.Windows.Forms.Panel
-    Friend WithEvents cNodeFind_ As System.Windows.Forms.Button
+    Friend WithEvents cNodeFind As System.Windows.Forms.Button
     Friend WithEvents cRichFind As System.Windows.Forms.Panel
     Friend WithEvents cNodeSeleText As System.Windows.Forms.TextBox
     Friend WithEvents cFindBtn As System.Windows.Forms.Button
     Friend WithEvents cFindText As System.Windows.Forms.TextBox
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents cHelpBtn As System.Windows.Forms.Button
     Friend WithEvents SizeBtn As System.Windows.Forms.NumericUpDown
-    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents cBackBtn As System.Windows.Forms.Button
     Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
     Friend WithEvents cPanelRich As System.Windows.Forms.Panel
     Friend WithEvents cRich As System.Windows.Forms.RichTextBox
     Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents cHint_ As System.Windows.Forms.CheckBox
+    Friend WithEvents cHint As System.Windows.Forms.CheckBox
     Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents コピー As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents cタグの機能を実行 As System.Windows.Forms.ToolStripMenuItem

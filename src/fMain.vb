@@ -30,11 +30,11 @@ Public Class fMain
         Me.Top = (scr.Bounds.Height - My.Settings.BeforeHeight) / 2
 
         If My.Settings.chipView = True Then
-            cHint_.Checked = True
+            cHint.Checked = True
         Else
-            cHint_.Checked = False
+            cHint.Checked = False
             ' Disposing removes every tooltip for this session; the checkbox only takes effect at
-            ' the next start, as cHint__Click tells the user.
+            ' the next start, as cHint_Click tells the user.
             ToolTip1.Dispose()
         End If
 
@@ -92,7 +92,7 @@ Public Class fMain
 
     End Function
 
-    Private Sub ccNodeSeleText_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cNodeSeleText.KeyPress
+    Private Sub cNodeSeleText_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cNodeSeleText.KeyPress
 
         If e.KeyChar = Chr(13) Then
             Find()
@@ -150,7 +150,7 @@ Public Class fMain
 
     End Function
 
-    Private Sub cNodeFind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cNodeFind_.Click
+    Private Sub cNodeFind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cNodeFind.Click
         Find()
     End Sub
 
@@ -410,11 +410,11 @@ Finds:
         cTree.SelectedNode = selNode
     End Sub
 
-    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub cHelpBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cHelpBtn.Click
         MessageBox.Show("ツールバーに配置された機能の役割を知るにはマウスポインタを合わせてください。表示させたくない場合には、ステータスバーの［ヒントの表示］のチェックを外してください。次回起動時から表示されなくなります。" & vbCrLf & vbCrLf & "にゃんずビューアは常に最前面に表示されます。タグの機能を実行した際やハイパーリンクをクリックした際に、見たい画面が下になって見難い時は、最小化してお使いください。", "操作説明", MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Private Sub cBackBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cBackBtn.Click
         If Not rBeforeSelect = "" Then
             NodeSelect(rBeforeSelect)
             ' The caret position was recorded by cTree_AfterSelect when the page was left.
@@ -443,7 +443,7 @@ Finds:
 
         My.Settings.FontSize = CInt(SizeBtn.Value)
 
-        My.Settings.chipView = cHint_.Checked
+        My.Settings.chipView = cHint.Checked
 
     End Sub
 
@@ -491,7 +491,7 @@ Finds:
             If (Strings.Left(str, ce) = rBook.項目の宣言語) Then
                 ' The rest of the line must equal a node's FullPath exactly, "+" separators
                 ' included.
-                Dim aaa As String = Trim(Strings.Right(str, Len(str) - Len(rBook.項目の宣言語)))
+                Dim nodePath As String = Trim(Strings.Right(str, Len(str) - Len(rBook.項目の宣言語)))
                 Dim remnd As TreeNode
                 rNodeEdit = 0
                 remnd = cTree.SelectedNode
@@ -501,7 +501,7 @@ Finds:
                 cTree.Visible = False
 
                 For Each remnd In GetAllNodes(cTree.Nodes)
-                    If remnd.FullPath = aaa Then
+                    If remnd.FullPath = nodePath Then
                         cTree.SelectedNode = remnd
                         cRich.Visible = True
                         cTree.Visible = True
@@ -563,7 +563,7 @@ Finds:
     ''' The click arrives after Checked has already toggled, so Cancel toggles it back. Yes closes
     ''' the form, which saves the setting in fMain_Closed.
     ''' </summary>
-    Private Sub cHint__Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cHint_.Click
+    Private Sub cHint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cHint.Click
 
         Dim ret As DialogResult
         ret = MessageBox.Show("ヒントの表示設定は次回起動時に反映されます。" & vbCrLf & vbCrLf & _
@@ -574,7 +574,7 @@ Finds:
         If ret = DialogResult.Yes Then
             Close()
         ElseIf ret = DialogResult.Cancel Then
-            cHint_.Checked = Not cHint_.Checked
+            cHint.Checked = Not cHint.Checked
         End If
 
     End Sub

@@ -39,7 +39,7 @@ Public Class JobTests
                 f.cRich.SelectionStart = 12
                 f.cTree.SelectedNode = root.Nodes(0)
                 Assert.StartsWith("Intro", f.cRich.Text)
-                f.Button2.PerformClick()
+                f.cBackBtn.PerformClick()
                 Assert.Equal("Guide+Tags", f.cTree.SelectedNode.FullPath)
                 Assert.StartsWith("Tags", f.cRich.Text)
                 Assert.Equal(12, f.cRich.SelectionStart)
@@ -51,9 +51,9 @@ Public Class JobTests
         Dim log = Viewer.Run(SampleBook,
             Sub(f)
                 f.cNodeSeleText.Text = "TA"
-                f.cNodeFind_.PerformClick()
+                f.cNodeFind.PerformClick()
                 Assert.Equal("Guide+Intro+Details", f.cTree.SelectedNode.FullPath)
-                f.cNodeFind_.PerformClick()
+                f.cNodeFind.PerformClick()
                 Assert.Equal("Guide+Tags", f.cTree.SelectedNode.FullPath)
             End Sub, DialogResult.Cancel, DialogResult.OK, DialogResult.Cancel)
         Assert.Equal({"fFindMs", "fFindMs", "fFindMs"}, log)
@@ -64,9 +64,9 @@ Public Class JobTests
         Dim log = Viewer.Run(SampleBook,
             Sub(f)
                 f.cNodeSeleText.Text = "zzz"
-                f.cNodeFind_.PerformClick()
+                f.cNodeFind.PerformClick()
                 f.cNodeSeleText.Text = " "
-                f.cNodeFind_.PerformClick()
+                f.cNodeFind.PerformClick()
                 Assert.Equal("Guide", f.cTree.SelectedNode.FullPath)
             End Sub)
         Assert.Equal({"「 zzz 」を含む項目は見つかりませんでした....(;´･ω･)", "検索語句が指定されていません"}, log)
@@ -182,7 +182,7 @@ Public Class JobTests
 
     <Fact>
     Sub HelpShowsTheUsage()
-        Dim log = Viewer.Run(SampleBook, Sub(f) f.Button1.PerformClick())
+        Dim log = Viewer.Run(SampleBook, Sub(f) f.cHelpBtn.PerformClick())
         Assert.Single(log)
         Assert.StartsWith("ツールバーに配置された機能の役割を知るには", log(0))
     End Sub
@@ -193,7 +193,7 @@ Public Class JobTests
         Viewer.Run(SampleBook,
             Sub(f)
                 AddHandler f.FormClosed, Sub() closed = True
-                Raise(f.cHint_, "OnClick", EventArgs.Empty)
+                Raise(f.cHint, "OnClick", EventArgs.Empty)
                 Assert.True(closed)
             End Sub, DialogResult.Yes)
         Assert.False(MySettings.Default.chipView)
@@ -201,12 +201,12 @@ Public Class JobTests
         Viewer.Run(SampleBook,
             Sub(f)
                 AddHandler f.FormClosed, Sub() closed = True
-                Assert.False(f.cHint_.Checked)
+                Assert.False(f.cHint.Checked)
                 Assert.Equal("", f.ToolTip1.GetToolTip(f.SizeBtn))
-                Raise(f.cHint_, "OnClick", EventArgs.Empty)
-                Assert.False(f.cHint_.Checked)
-                Raise(f.cHint_, "OnClick", EventArgs.Empty)
-                Assert.True(f.cHint_.Checked)
+                Raise(f.cHint, "OnClick", EventArgs.Empty)
+                Assert.False(f.cHint.Checked)
+                Raise(f.cHint, "OnClick", EventArgs.Empty)
+                Assert.True(f.cHint.Checked)
                 Assert.False(closed)
             End Sub, DialogResult.Cancel, DialogResult.No)
         Assert.True(MySettings.Default.chipView)
