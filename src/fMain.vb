@@ -78,9 +78,7 @@ Public Class fMain
 
         If Not cTree.SelectedNode Is Nothing Then
             If Not cTree.SelectedNode.Parent Is Nothing Then
-                Dim nd As New TreeNode
-                nd = cTree.SelectedNode.Parent
-                GroupText = nd.Text
+                GroupText = cTree.SelectedNode.Parent.Text
             Else
                 GroupText = ""
             End If
@@ -185,8 +183,7 @@ Public Class fMain
                 End If
             End If
             If r作者 = False Then
-                If cTree.Nodes(0).Text = "にゃんずプロセッサ取扱説明書" Then
-                Else
+                If cTree.Nodes(0).Text <> "にゃんずプロセッサ取扱説明書" Then
                     If Directory.Exists(strPWAfter) Then
                         Application.DoEvents()
                         If cTree.Nodes(0).Text <> rBeforeName Then
@@ -364,9 +361,8 @@ Finds:
     ''' repainting each step.
     ''' </summary>
     Private Sub 展開()
-        If cTree.SelectedNode Is Nothing Then
-        Else
-            cTree.Visible = 0
+        If Not cTree.SelectedNode Is Nothing Then
+            cTree.Visible = False
             Application.DoEvents()
             cTree.CollapseAll()
             cTree.SelectedNode = cTree.Nodes(0)
@@ -374,7 +370,7 @@ Finds:
             cTree.SelectedNode.Expand()
             cTree.TopNode = cTree.Nodes(0)
 
-            cTree.Visible = 1
+            cTree.Visible = True
         End If
     End Sub
 
@@ -487,14 +483,13 @@ Finds:
 
         ' Declarations of two characters or fewer are ignored. The page tag is tested first, then
         ' URL, then e-mail, so a declaration that prefixes a later one wins.
-        If (ce > 2) Then
+        If (ce > TAG_NAGASA) Then
             If (Strings.Left(str, ce) = rBook.項目の宣言語) Then
                 ' The rest of the line must equal a node's FullPath exactly, "+" separators
                 ' included.
                 Dim nodePath As String = Trim(Strings.Right(str, Len(str) - Len(rBook.項目の宣言語)))
                 Dim remnd As TreeNode
                 rNodeEdit = 0
-                remnd = cTree.SelectedNode
                 Dim fMnode As TreeNode = cTree.SelectedNode
                 ' Both controls are hidden while searching, and every exit path shows them again.
                 cRich.Visible = False
@@ -519,7 +514,7 @@ Finds:
             End If
         End If
 
-        If (hl > 2) Then
+        If (hl > TAG_NAGASA) Then
             If (Strings.Left(str, hl) = rBook.URLの宣言語) Then
                 Dim url As String = Trim(Strings.Right(str, Len(str) - Len(rBook.URLの宣言語)))
                 If LCase(Strings.Left(url, 7)) <> LCase("http://") Then
@@ -537,7 +532,7 @@ Finds:
             End If
         End If
 
-        If (el > 2) Then
+        If (el > TAG_NAGASA) Then
             If (Strings.Left(str, el) = rBook.EMailの宣言語) Then
                 Dim EMail As String = Trim(Strings.Right(str, Len(str) - Len(rBook.EMailの宣言語)))
                 ' "@" must be present and not first; "a@" still passes.
